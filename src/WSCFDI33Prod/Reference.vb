@@ -1356,26 +1356,46 @@ Namespace WSCFDI33Prod
         End Property
     End Class
 
+    ''' <summary>
+    ''' Handlers of this namespace's clients, soapHttpEndpoint and soapHttpEndpointHttps, typed with
+    ''' WSCFDI33Prod's event args.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "4.0.30319.18020")>  _
+    Public Delegate Sub CancelarCFDICompletedEventHandler(ByVal sender As Object, ByVal e As WSCFDI33Prod.CancelarCFDICompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "4.0.30319.18020")>  _
+    Public Delegate Sub CancelacionAsincronaCompletedEventHandler(ByVal sender As Object, ByVal e As WSCFDI33Prod.CancelacionAsincronaCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "4.0.30319.18020")>  _
+    Public Delegate Sub CambiarPasswordCompletedEventHandler(ByVal sender As Object, ByVal e As WSCFDI33Prod.CambiarPasswordCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "4.0.30319.18020")>  _
+    Public Delegate Sub ConsultarComplementoTimbreCompletedEventHandler(ByVal sender As Object, ByVal e As WSCFDI33Prod.ConsultarComplementoTimbreCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "4.0.30319.18020")>  _
+    Public Delegate Sub ConsultarComprobantesCompletedEventHandler(ByVal sender As Object, ByVal e As WSCFDI33Prod.ConsultarComprobantesCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "4.0.30319.18020")>  _
+    Public Delegate Sub TimbrarCFDICompletedEventHandler(ByVal sender As Object, ByVal e As WSCFDI33Prod.TimbrarCFDICompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "4.0.30319.18020")>  _
+    Public Delegate Sub EstatusCancelacionAsincronaCompletedEventHandler(ByVal sender As Object, ByVal e As WSCFDI33Prod.EstatusCancelacionAsincronaCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "4.0.30319.18020")>  _
+    Public Delegate Sub ObtenerPDFCompletedEventHandler(ByVal sender As Object, ByVal e As WSCFDI33Prod.ObtenerPDFCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "4.0.30319.18020")>  _
+    Public Delegate Sub ObtenerAcuseEnvioCompletedEventHandler(ByVal sender As Object, ByVal e As WSCFDI33Prod.ObtenerAcuseEnvioCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "4.0.30319.18020")>  _
+    Public Delegate Sub ObtenerAcuseCancelacionCompletedEventHandler(ByVal sender As Object, ByVal e As WSCFDI33Prod.ObtenerAcuseCancelacionCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "4.0.30319.18020")>  _
+    Public Delegate Sub ConsultarTimbrePorReferenciaCompletedEventHandler(ByVal sender As Object, ByVal e As WSCFDI33Prod.ConsultarTimbrePorReferenciaCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "4.0.30319.18020")>  _
+    Public Delegate Sub ConsultarCreditosCompletedEventHandler(ByVal sender As Object, ByVal e As WSCFDI33Prod.ConsultarCreditosCompletedEventArgs)
 End Namespace
-
-''' <summary>
-''' These delegates live in the outer VelneNix namespace, so their argument types are qualified
-''' with WSCFDI33Prod.
-''' </summary>
-<System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "4.0.30319.18020")>  _
-Public Delegate Sub CancelarCFDICompletedEventHandler(ByVal sender As Object, ByVal e As WSCFDI33Prod.CancelarCFDICompletedEventArgs)
-
-<System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "4.0.30319.18020")>  _
-Public Delegate Sub CancelacionAsincronaCompletedEventHandler(ByVal sender As Object, ByVal e As WSCFDI33Prod.CancelacionAsincronaCompletedEventArgs)
-
-<System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "4.0.30319.18020")>  _
-Public Delegate Sub CambiarPasswordCompletedEventHandler(ByVal sender As Object, ByVal e As WSCFDI33Prod.CambiarPasswordCompletedEventArgs)
-
-<System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "4.0.30319.18020")>  _
-Public Delegate Sub ConsultarComplementoTimbreCompletedEventHandler(ByVal sender As Object, ByVal e As WSCFDI33Prod.ConsultarComplementoTimbreCompletedEventArgs)
-
-<System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "4.0.30319.18020")>  _
-Public Delegate Sub ConsultarComprobantesCompletedEventHandler(ByVal sender As Object, ByVal e As WSCFDI33Prod.ConsultarComprobantesCompletedEventArgs)
 
 ''' <summary>
 ''' Unqualified argument types here resolve against VelneNix and the project's imports, not
@@ -1389,3 +1409,30 @@ Public Delegate Sub CancelarUnaRetencionCompletedEventHandler(ByVal sender As Ob
 
 <System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "4.0.30319.33440")>  _
 Public Delegate Sub ConsultarComplementoTimbreRetencionCompletedEventHandler(ByVal sender As Object, ByVal e As ConsultarComplementoTimbreRetencionCompletedEventArgs)
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "4.0.30319.33440")>  _
+Public Delegate Sub TimbrarRetencionCompletedEventHandler(ByVal sender As Object, ByVal e As TimbrarRetencionCompletedEventArgs)
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "4.0.30319.33440")>  _
+Public Delegate Sub TimbrarRetencionTestCompletedEventHandler(ByVal sender As Object, ByVal e As TimbrarRetencionTestCompletedEventArgs)
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "4.0.30319.33440")>  _
+Public Delegate Sub ObtenerPDFRetencionCompletedEventHandler(ByVal sender As Object, ByVal e As ObtenerPDFRetencionCompletedEventArgs)
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "4.0.30319.33440")>  _
+Public Delegate Sub ObtenerAcuseEnvioRetencionCompletedEventHandler(ByVal sender As Object, ByVal e As ObtenerAcuseEnvioRetencionCompletedEventArgs)
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "4.0.30319.33440")>  _
+Public Delegate Sub ObtenerAcuseCancelacionRetencionCompletedEventHandler(ByVal sender As Object, ByVal e As ObtenerAcuseCancelacionRetencionCompletedEventArgs)
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "4.0.30319.33440")>  _
+Public Delegate Sub ObtenerSeguimientoCancelacionRetencionCompletedEventHandler(ByVal sender As Object, ByVal e As ObtenerSeguimientoCancelacionRetencionCompletedEventArgs)
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "4.0.30319.33440")>  _
+Public Delegate Sub ConsultarTimbreRetencionPorReferenciaCompletedEventHandler(ByVal sender As Object, ByVal e As ConsultarTimbreRetencionPorReferenciaCompletedEventArgs)
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "4.0.30319.33440")>  _
+Public Delegate Sub ConsultarCreditosRetencionCompletedEventHandler(ByVal sender As Object, ByVal e As ConsultarCreditosRetencionCompletedEventArgs)
+
+<System.CodeDom.Compiler.GeneratedCodeAttribute("wsdl", "4.0.30319.33440")>  _
+Public Delegate Sub ConsultarComprobantesRetencionCompletedEventHandler(ByVal sender As Object, ByVal e As ConsultarComprobantesRetencionCompletedEventArgs)
