@@ -98,6 +98,6 @@ Public NotInheritable Class Entorno
     Public Sub Dispose() Implements IDisposable.Dispose
         If Not servicio.HasExited Then servicio.Kill()
         servicio.WaitForExit()
-        Directory.Delete(carpeta, True)
+        If Directory.Exists(carpeta) Then Directory.Delete(carpeta, True)
     End Sub
 End Class
