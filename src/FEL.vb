@@ -193,9 +193,6 @@ Public Class FEL
             ' not the namespace.
             RetencionesUbicacion = InStr(xmlTexto, "retenciones:Retenciones")
             CartaPorteUbicacion = InStr(xmlTexto, "cartaporte:CartaPorte")
-            ' This overwrites the WSRetencionPruebas URL read by LeerUrl, so in test mode the
-            ' retention client is built with the WSPruebasCartaPorte URL.
-            mRutaRetTimbrarPruebas = mRutaWSPruebasCartaporte
 
             If RetencionesUbicacion > 0 Then
                 Dim RetencionTest As WSRetencion = New WSRetencion(mRutaRetTimbrarPruebas)
@@ -361,7 +358,7 @@ Public Class FEL
 
                 resultadoCancelacion = objRespuesta.CancelarCFDI(mUser, mpwd, mRfc, listUUIDs.ToArray, certificado, mPwdKey)
 
-                ' Each detail adds three pipe-terminated fields, code|message|UUID|. If
+                ' Each detail adds three pipe-terminated fields, code|message|UUID|. On success, if
                 ' DetallesCancelacion is Nothing, ToList throws and the Catch below reports it.
                 If resultadoCancelacion.OperacionExitosa = True Then
                     ListaDeResultados = resultadoCancelacion.DetallesCancelacion.ToList
@@ -377,12 +374,14 @@ Public Class FEL
                 Else
                     mensajedetalle = resultadoCancelacion.MensajeError & "|"
                     mensajedetalle &= resultadoCancelacion.MensajeErrorDetallado & "|"
-                    ListaDeResultados = resultadoCancelacion.DetallesCancelacion.ToList
-                    For Each res As WSCFDI33Prod.DetalleCancelacion In ListaDeResultados
-                        mensajedetalle &= Trim(res.CodigoResultado) & "|"
-                        mensajedetalle &= Trim(res.MensajeResultado) & "|"
-                        mensajedetalle &= Trim(res.UUID) & "|" 'FOLIO DE CANCELACIÓN
-                    Next
+                    If resultadoCancelacion.DetallesCancelacion IsNot Nothing Then
+                        ListaDeResultados = resultadoCancelacion.DetallesCancelacion.ToList
+                        For Each res As WSCFDI33Prod.DetalleCancelacion In ListaDeResultados
+                            mensajedetalle &= Trim(res.CodigoResultado) & "|"
+                            mensajedetalle &= Trim(res.MensajeResultado) & "|"
+                            mensajedetalle &= Trim(res.UUID) & "|" 'FOLIO DE CANCELACIÓN
+                        Next
+                    End If
                     mDescripcionError = mensajedetalle
                 End If
             Else

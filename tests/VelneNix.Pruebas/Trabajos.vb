@@ -48,8 +48,8 @@ Public Class Trabajos
     End Sub
 
     <Fact>
-    Public Sub TimbrarRetencionEnPruebas_UsaLaRutaDeCartaPorte()
-        TimbrarRetencion("1", "WSPruebasCartaPorte", "TimbrarRetencionTest")
+    Public Sub TimbrarRetencionEnPruebas_UsaLaRutaDeRetencionPruebas()
+        TimbrarRetencion("1", "WSRetencionPruebas", "TimbrarRetencionTest")
     End Sub
 
     <Fact>
