@@ -483,10 +483,10 @@ Public Class FEL
                 detalleEntrada.Motivo = mMotivoCancelacion
                 detalleEntrada.FolioSustitucion = mUuidSustitucion
                 ListaCancelacion(0) = detalleEntrada
-                datosTimbrado = "CFDI Total=" & Convert.ToString(ListaCancelacion(0).Total) & Convert.ToChar(13) & Convert.ToChar(10) &
-                                "CFDI RFC Receptor=" & ListaCancelacion(0).RFCReceptor & Convert.ToChar(13) & Convert.ToChar(10) &
-                                "CFDI UUID=" & ListaCancelacion(0).UUID & Convert.ToChar(13) & Convert.ToChar(10) &
-                                "CFDI RFC Emisor=" & mRfc & Convert.ToChar(13) & Convert.ToChar(10)
+                datosTimbrado = "CFDI Total=" & Convert.ToString(ListaCancelacion(0).Total) & vbCrLf &
+                                "CFDI RFC Receptor=" & ListaCancelacion(0).RFCReceptor & vbCrLf &
+                                "CFDI UUID=" & ListaCancelacion(0).UUID & vbCrLf &
+                                "CFDI RFC Emisor=" & mRfc & vbCrLf
 
                 ' The log entry includes the total, both RFCs and the UUID.
                 _log.Write("Datos: " & datosTimbrado, Contract.Constants.LogMessageType.Information)
@@ -517,13 +517,13 @@ Public Class FEL
                         ListaDeResultados = resultadoCancelacion.DetallesCancelacion.ToList
 
 
-                        detalleError = "<RespuestaPac>" & Convert.ToChar(13) & Convert.ToChar(10) &
-                            "<UUID>" & ListaDeResultados(0).UUID & "</UUID>" & Convert.ToChar(13) & Convert.ToChar(10) &
-                            "<CodigoResultado>" & ListaDeResultados(0).CodigoResultado & "</CodigoResultado>" & Convert.ToChar(13) & Convert.ToChar(10) &
-                            "<EsCancelable>" & ListaDeResultados(0).EsCancelable & "</EsCancelable>" & Convert.ToChar(13) & Convert.ToChar(10) &
-                            "<MensajeResultado>" & ListaDeResultados(0).MensajeResultado & "</MensajeResultado>" & Convert.ToChar(13) & Convert.ToChar(10) &
-                            "<OperacionExitosa>" & Convert.ToString(resultadoCancelacion.OperacionExitosa) & "</OperacionExitosa>" & Convert.ToChar(13) & Convert.ToChar(10) &
-                            "<MensajeError>" & resultadoCancelacion.MensajeError + " " + (descripcionAcuse.MensajeError + " " + descripcionAcuse.MensajeErrorDetallado) + "</MensajeError>" & Convert.ToChar(13) & Convert.ToChar(10) &
+                        detalleError = "<RespuestaPac>" & vbCrLf &
+                            "<UUID>" & ListaDeResultados(0).UUID & "</UUID>" & vbCrLf &
+                            "<CodigoResultado>" & ListaDeResultados(0).CodigoResultado & "</CodigoResultado>" & vbCrLf &
+                            "<EsCancelable>" & ListaDeResultados(0).EsCancelable & "</EsCancelable>" & vbCrLf &
+                            "<MensajeResultado>" & ListaDeResultados(0).MensajeResultado & "</MensajeResultado>" & vbCrLf &
+                            "<OperacionExitosa>" & Convert.ToString(resultadoCancelacion.OperacionExitosa) & "</OperacionExitosa>" & vbCrLf &
+                            "<MensajeError>" & resultadoCancelacion.MensajeError + " " + (descripcionAcuse.MensajeError + " " + descripcionAcuse.MensajeErrorDetallado) + "</MensajeError>" & vbCrLf &
                             "</RespuestaPac>"
 
                         ' Ack holds the acknowledgement XML, then CRLF, then the RespuestaPac
@@ -532,7 +532,7 @@ Public Class FEL
                         If IsNothing(xmlRespuestaAcuse) Then
                             mack = detalleError
                         Else
-                            mack = xmlRespuestaAcuse & Convert.ToChar(13) & Convert.ToChar(10) & detalleError
+                            mack = xmlRespuestaAcuse & vbCrLf & detalleError
                             Modulo.ConstruirArchivoTexto(Me.mRutaArchivo, xmlRespuestaAcuse, mDescripcionError)
                         End If
                     Else
