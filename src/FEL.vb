@@ -195,13 +195,13 @@ Public Class FEL
             CartaPorteUbicacion = InStr(xmlTexto, "cartaporte:CartaPorte")
 
             If RetencionesUbicacion > 0 Then
-                Dim RetencionTest As WSRetencion = New WSRetencion(mRutaRetTimbrarPruebas)
+                Dim clienteRetencion As WSRetencion = New WSRetencion(mRutaRetTimbrarPruebas)
                 Dim oRespuestaRetenciones As RespuestaRetencion = New RespuestaRetencion
                 If mModoPruebas Then
-                    oRespuestaRetenciones = RetencionTest.TimbrarRetencionTest(mUser, mpwd, xmlTexto, folioOperacion)
+                    oRespuestaRetenciones = clienteRetencion.TimbrarRetencionTest(mUser, mpwd, xmlTexto, folioOperacion)
                 Else
                     'Si llega un XML de retenciones lo mandamos al método de producción nuevo firmado con cdfi
-                    oRespuestaRetenciones = RetencionTest.TimbrarRetencion(mUser, mpwd, xmlTexto, folioOperacion)
+                    oRespuestaRetenciones = clienteRetencion.TimbrarRetencion(mUser, mpwd, xmlTexto, folioOperacion)
                 End If
 
                 ' Success requires both an empty response code and a returned XML. Otherwise the
@@ -219,9 +219,9 @@ Public Class FEL
                 If CartaPorteUbicacion > 0 Then
                     mRutaRetTimbrarPruebas = mRutaWSPruebasCartaporte
                 End If
-                Dim respuesta As WSCFDI33 = New WSCFDI33(mRutaWebServicePruebas)
+                Dim clienteCFDI As WSCFDI33 = New WSCFDI33(mRutaWebServicePruebas)
                 Dim respuestaCFDI As RespuestaTFD33 = New RespuestaTFD33
-                respuestaCFDI = respuesta.TimbrarCFDI(mUser, mpwd, xmlTexto, folioOperacion)
+                respuestaCFDI = clienteCFDI.TimbrarCFDI(mUser, mpwd, xmlTexto, folioOperacion)
                 ' A response code of 0 means the CFDI was stamped.
                 If respuestaCFDI.CodigoRespuesta = 0 Then
                     xmlFactura = respuestaCFDI.XMLResultado
@@ -275,13 +275,13 @@ Public Class FEL
             Dim RetencionesUbicacion As Long
             RetencionesUbicacion = InStr(xmlTexto, "retenciones:Retenciones")
             If RetencionesUbicacion > 0 Then
-                Dim RetencionTest As WSRetencion = New WSRetencion(mRutaRetTimbrarProd)
+                Dim clienteRetencion As WSRetencion = New WSRetencion(mRutaRetTimbrarProd)
                 Dim oRespuestaRetenciones As RespuestaRetencion = New RespuestaRetencion
                 If mModoPruebas Then
-                    oRespuestaRetenciones = RetencionTest.TimbrarRetencionTest(mUser, mpwd, xmlTexto, folioOperacion)
+                    oRespuestaRetenciones = clienteRetencion.TimbrarRetencionTest(mUser, mpwd, xmlTexto, folioOperacion)
                 Else
                     'Si llega un XML de retenciones lo mandamos al método de producción nuevo firmado con cdfi
-                    oRespuestaRetenciones = RetencionTest.TimbrarRetencion(mUser, mpwd, xmlTexto, folioOperacion)
+                    oRespuestaRetenciones = clienteRetencion.TimbrarRetencion(mUser, mpwd, xmlTexto, folioOperacion)
                 End If
 
                 If oRespuestaRetenciones.CodigoRespuesta = Nothing And oRespuestaRetenciones.XMLResultado <> Nothing Then
@@ -294,9 +294,9 @@ Public Class FEL
 
             Else
 
-                Dim respuestaCFDI As WSCFDI33Prod.soapHttpEndpointHttps = New WSCFDI33Prod.soapHttpEndpointHttps(mRutaWebServiceProd)
+                Dim clienteCFDI As WSCFDI33Prod.soapHttpEndpointHttps = New WSCFDI33Prod.soapHttpEndpointHttps(mRutaWebServiceProd)
                 Dim respuesta As WSCFDI33Prod.RespuestaTFD33 = New WSCFDI33Prod.RespuestaTFD33
-                respuesta = respuestaCFDI.TimbrarCFDI(mUser, mpwd, xmlTexto, folioOperacion)
+                respuesta = clienteCFDI.TimbrarCFDI(mUser, mpwd, xmlTexto, folioOperacion)
                 If respuesta.CodigoRespuesta = 0 Then
                     xmlFactura = respuesta.XMLResultado
                 Else
@@ -349,14 +349,14 @@ Public Class FEL
                 certificado = certificado.Replace("-----BEGIN PKCS12-----", "")
                 certificado = certificado.Replace("-----END PKCS12-----", "")
 
-                Dim objRespuesta As WSCFDI33Prod.soapHttpEndpointHttps = New WSCFDI33Prod.soapHttpEndpointHttps(mRutaWebServiceProd)
+                Dim clienteCFDI As WSCFDI33Prod.soapHttpEndpointHttps = New WSCFDI33Prod.soapHttpEndpointHttps(mRutaWebServiceProd)
                 Dim resultadoCancelacion As WSCFDI33Prod.RespuestaCancelacion = New WSCFDI33Prod.RespuestaCancelacion
                 Dim ListaDeResultados As List(Of WSCFDI33Prod.DetalleCancelacion) = New List(Of WSCFDI33Prod.DetalleCancelacion)
                 Dim listUUIDs As List(Of String) = New List(Of String)
                 ' Exactly one UUID is cancelled per call.
                 listUUIDs.Add(mUuid)
 
-                resultadoCancelacion = objRespuesta.CancelarCFDI(mUser, mpwd, mRfc, listUUIDs.ToArray, certificado, mPwdKey)
+                resultadoCancelacion = clienteCFDI.CancelarCFDI(mUser, mpwd, mRfc, listUUIDs.ToArray, certificado, mPwdKey)
 
                 ' Each detail adds three pipe-terminated fields, code|message|UUID|. On success, if
                 ' DetallesCancelacion is Nothing, ToList throws and the Catch below reports it.
@@ -464,12 +464,12 @@ Public Class FEL
                     mDescripcionError = "No se encontró el archivo " & mRutaXMLCFDI
                 End If
 
-                Dim objRespuesta As wsCFDIFEL33.soapHttpEndpoint = New wsCFDIFEL33.soapHttpEndpoint
+                Dim clienteCFDI As wsCFDIFEL33.soapHttpEndpoint = New wsCFDIFEL33.soapHttpEndpoint
                 Dim detalleEntrada As wsCFDIFEL33.DetalleCFDICancelacion = New wsCFDIFEL33.DetalleCFDICancelacion
                 If mModoPruebas Then
-                    objRespuesta.Url = mRutaWebServicePruebas
+                    clienteCFDI.Url = mRutaWebServicePruebas
                 Else
-                    objRespuesta.Url = mRutaWebServiceProd
+                    clienteCFDI.Url = mRutaWebServiceProd
                 End If
                 ' A one-element array, because the service takes a list but only mUuid is
                 ' cancelled.
@@ -502,7 +502,7 @@ Public Class FEL
                 Dim detalleError As String
                 Dim xmlRespuestaAcuse As String
                 _log.Write("Inicia cancelación: ", Contract.Constants.LogMessageType.Information)
-                Dim resultadoCancelacion As wsCFDIFEL33.RespuestaCancelacion = objRespuesta.CancelarCFDI(mUser, mpwd, mRfc, ListaCancelacion, certificado, mPwdKey)
+                Dim resultadoCancelacion As wsCFDIFEL33.RespuestaCancelacion = clienteCFDI.CancelarCFDI(mUser, mpwd, mRfc, ListaCancelacion, certificado, mPwdKey)
                 _log.Write("Respuesta: " & resultadoCancelacion.MensajeError, Contract.Constants.LogMessageType.Information)
 
                 ' Only the first detail is inspected. A non-empty MensajeResultado means the
@@ -512,7 +512,7 @@ Public Class FEL
                     If resultadoCancelacion.DetallesCancelacion(0).MensajeResultado <> "" Then
                         xmlRespuestaAcuse = ""
 
-                        descripcionAcuse = objRespuesta.ObtenerAcuseCancelacion(mUser, mpwd, mUuid)
+                        descripcionAcuse = clienteCFDI.ObtenerAcuseCancelacion(mUser, mpwd, mUuid)
                         xmlRespuestaAcuse = descripcionAcuse.XMLResultado
                         ListaDeResultados = resultadoCancelacion.DetallesCancelacion.ToList
 
